@@ -10,6 +10,7 @@ Public Class FormMain
     Private Const WM_SYSCOMMAND As Integer = 274, SC_MOVE As Long = 61456&, WM_NCLBUTTONDOWN As Integer = 161, HTCAPTION As Short = 2
     Private Const WM_LBUTTONDBLCLK As Integer = &H203
     Private Const EM_LINEFROMCHAR As Integer = &HC9
+    Private DoubleClickUp As Boolean
     Declare Function ReleaseCapture Lib "user32.dll" () As Integer
 
     Private Sub WindowMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -64,9 +65,9 @@ Public Class FormMain
 
                     EditBox_Space = ""
                     If EditBox.TextLength <> 0 Then
-                        ' With wParam -1, EM_LINEFROMCHAR returns the line holding the caret. Its
-                        ' leading spaces are copied so the inserted line keeps the same indent.
-                        EditBox_Line = SendMessage(EditBox.Handle, EM_LINEFROMCHAR, -1, 0)
+                        ' The line holding the caret. Its leading spaces are copied so the
+                        ' inserted line keeps the same indent.
+                        EditBox_Line = EditBox.GetLineFromCharIndex(EditBox.SelectionStart)
                         EditBox_LineCommand = EditBox.Lines(EditBox_Line)
                         For j = 1 To EditBox_LineCommand.Length
                             Space_char = Mid(EditBox_LineCommand, j, 1)
@@ -154,8 +155,8 @@ Public Class FormMain
                                     Next
                                     Node = Node.Nodes.Add(TextCount)
                                 End If
-                                FrontNodeLevel = SpaceOffset / 2
                             End If
+                            FrontNodeLevel = SpaceOffset / 2
 
                         End If
                     End If
@@ -180,7 +181,7 @@ Public Class FormMain
     End Function
 
     Private Sub EditTree_KeyDown(sender As Object, e As KeyEventArgs) Handles EditTree.KeyDown
-        Select Case e.KeyValue
+        Select Case e.KeyCode
             ' Letter keys without modifiers act as tree commands. W and S reorder among siblings,
             ' A and D change level, Q adds a child, E adds a sibling and R adds a top-level node.
             Case Keys.W
@@ -241,6 +242,7 @@ Public Class FormMain
         ' collapse toggle does not run, and the inline editor opens instead.
         If m.HWnd.Equals(EditTree.Handle) And m.Msg = WM_LBUTTONDBLCLK Then
             EditTree_Editing()
+            DoubleClickUp = True
             Return True
         Else
             Return False
@@ -249,8 +251,10 @@ Public Class FormMain
 
     Private Sub EditTree_MouseClick(sender As Object, e As MouseEventArgs) Handles EditTree.MouseClick
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            ' A left click closes the inline editor without committing.
-            EditTextBox.Hide()
+            ' A left click closes the inline editor without committing. Mono raises a click for
+            ' the button-up after a swallowed double-click, which Windows does not; it is passed.
+            If Not DoubleClickUp Then EditTextBox.Hide()
+            DoubleClickUp = False
         Else
             EditTextBox.Focus()
             EditTextBox.Select(EditTextBox.TextLength, 1)
@@ -301,41 +305,38 @@ Public Class FormMain
 
                             Node = EditTree.Nodes.Add(TextCount)
                         Else
-                            ' These keys attach to the previous node's parent, so they sit beside
-                            ' the key before them, such as "default:" in a template. Every
+                            '自动添加相同级Node放置位置
+                            Select Case NodeLevel / 2 - FrontNodeLevel
+                                Case -1                              '刚好缩进1格
+                                    Node = Node.Parent.Parent.Nodes.Add(TextCount)
+                                Case 0                               '刚好缩进0格
+                                    Node = Node.Parent.Nodes.Add(TextCount)
+                                Case 1                               '刚好缩进1+格
+                                    Node = Node.Nodes.Add(TextCount)
+                                Case Else                            '0 ~ -1 被舍弃   不是 0 -1的奇数
+                                    For j As Integer = NodeLevel / 2 To FrontNodeLevel
+                                        Node = Node.Parent
+                                    Next
+                                    Node = Node.Nodes.Add(TextCount)
+                            End Select
+                            ' These keys are placed by their indent like any other line. Every
                             ' following line starting with "-" becomes their child, whatever its
-                            ' indent.
+                            ' indent, up to the end of the text.
                             If TextCount.StartsWith("permissions:") Or TextCount.StartsWith("inheritance:") Then
-                                Node = Node.Parent.Nodes.Add(TextCount)
                                 BcVal = 1
-                                TextCount = TextLine(i + BcVal).Trim
+                                TextCount = If(i + BcVal < TextLine.Length, TextLine(i + BcVal).Trim, "")
                                 While TextCount.StartsWith("-")
                                     Node.Nodes.Add(TextCount)
                                     BcVal += 1
-                                    TextCount = TextLine(i + BcVal).Trim
+                                    TextCount = If(i + BcVal < TextLine.Length, TextLine(i + BcVal).Trim, "")
                                 End While
                                 ' Skips the consumed list lines, so Next lands on the first line
                                 ' after them. Example: a key at 10 with items at 11 and 12 ends
                                 ' with BcVal 3, i becomes 12, and the loop resumes at 13.
                                 i = i + BcVal - 1
-                            Else
-                                '自动添加相同级Node放置位置
-                                Select Case NodeLevel / 2 - FrontNodeLevel
-                                    Case -1                              '刚好缩进1格
-                                        Node = Node.Parent.Parent.Nodes.Add(TextCount)
-                                    Case 0                               '刚好缩进0格
-                                        Node = Node.Parent.Nodes.Add(TextCount)
-                                    Case 1                               '刚好缩进1+格
-                                        Node = Node.Nodes.Add(TextCount)
-                                    Case Else                            '0 ~ -1 被舍弃   不是 0 -1的奇数
-                                        For j As Integer = NodeLevel / 2 To FrontNodeLevel
-                                            Node = Node.Parent
-                                        Next
-                                        Node = Node.Nodes.Add(TextCount)
-                                End Select
                             End If
-                            FrontNodeLevel = NodeLevel / 2
                         End If
+                        FrontNodeLevel = NodeLevel / 2
                     End If
                 End If
             Catch Ex As Exception
@@ -389,7 +390,7 @@ Public Class FormMain
         Dim Node As TreeNode
         If CheckNodeIsSelect() Then
             Node = EditTree.SelectedNode
-            EditTree.Nodes().Remove(Node)
+            Node.Remove()
         End If
     End Sub
 
@@ -455,7 +456,7 @@ Public Class FormMain
             NodeInfo = NodeChild.Nodes.Add("inheritance: []") '创建节点
             NodeInfo = NodeChild.Nodes.Add("info:")         '创建节点
             NodePrefix = NodeInfo.Nodes.Add("prefix:")
-            NodePrefix = NodeInfo.Nodes.Add("suffix:''")
+            NodePrefix = NodeInfo.Nodes.Add("suffix: ''")
             EditTree.ExpandAll()
 
         End If
@@ -539,8 +540,8 @@ Public Class FormMain
                 If Not NodeDStart Is Nothing Then
                     Node.Remove()
                     ' The node becomes the second child of its previous sibling, or of its next
-                    ' sibling when it was first.
-                    NodeDStart.Nodes.Insert(1, Node)
+                    ' sibling when it was first; the only child where that sibling has none.
+                    NodeDStart.Nodes.Insert(Math.Min(1, NodeDStart.Nodes.Count), Node)
                     EditTree.SelectedNode = Node
                 End If
             End If
@@ -573,7 +574,7 @@ Public Class FormMain
         If KeyVal = Keys.Enter Then
             ' Runs on KeyUp, after the line break is in place, so the caret is already on the new
             ' line. Minus one gives the line just ended, whose leading spaces are repeated.
-            Line = SendMessage(sender.Handle, EM_LINEFROMCHAR, -1, 0) - 1
+            Line = sender.GetLineFromCharIndex(sender.SelectionStart) - 1
             Str1 = sender.Lines(Line)
             Space = ""
             For i = 1 To Str1.Length
@@ -587,7 +588,7 @@ Public Class FormMain
     Private Sub EditBox_KeyDown(
     ByVal sender As TextBox,
         ByVal e As System.Windows.Forms.KeyEventArgs) Handles EditBox.KeyDown
-        Select Case e.KeyValue
+        Select Case e.KeyCode
             Case Keys.A
                 If e.Control And Not e.Alt And Not e.Shift Then
                     sender.SelectAll()
@@ -625,20 +626,18 @@ Public Class FormMain
 
     ''' <summary>
     ''' A depth-first walk in tree order. It takes the first child if there is one, else the next
-    ''' sibling, else climbs until an ancestor has a next sibling. At root level FrontNodeCount
-    ''' indexes the current root, and the walk ends after the last root.
+    ''' sibling, else climbs until an ancestor has a next sibling. The walk ends after the last
+    ''' root.
     ''' </summary>
     Sub NodeToText()
         Dim Node As TreeNode
         Dim NodeText As String
-        Dim FrontNodeCount As Integer
 
         EditBox.Clear()
         If EditTree.GetNodeCount(True) = 0 Then Exit Sub
         EditBox.Clear()
-        Node = EditTree.TopNode
+        Node = EditTree.Nodes(0)
         NodeText = Nothing
-        FrontNodeCount = 0
         NodeToTextAdd(Node)
         While True
             If Node.Nodes.Count <> 0 Then
@@ -661,14 +660,7 @@ Public Class FormMain
                                 Node = Node.Parent
                             End If
                         Else
-                            If Not EditTree.Nodes(FrontNodeCount).NextNode Is Nothing Then
-                                FrontNodeCount = FrontNodeCount + 1
-                                Node = EditTree.Nodes(FrontNodeCount)
-                                NodeToTextAdd(Node)
-                                Exit Do
-                            Else
-                                Exit Sub
-                            End If
+                            Exit Sub
                         End If
                     End If
                 Loop
@@ -697,7 +689,7 @@ Public Class FormMain
     End Sub
 
     Private Sub EditTextBox_KeyDown(sender As TextBox, e As KeyEventArgs) Handles EditTextBox.KeyDown
-        Select Case e.KeyValue
+        Select Case e.KeyCode
             Case Keys.Enter
                 If Not e.Control And Not e.Alt And Not e.Shift Then
                     ' Enter writes the text to the node. Escape below discards it.
@@ -747,6 +739,10 @@ Public Class FormMain
 
     Private Sub Ts_ExitButton_Click(sender As Object, e As EventArgs) Handles Ts_ExitButton.Click
         Me.Close()
+    End Sub
+
+    Private Sub Ts_AboutButton_Click(sender As Object, e As EventArgs) Handles Ts_AboutButton.Click
+        MsgBox(Me.Text + vbCrLf + "Version : " + Me.ProductVersion)
     End Sub
 
     Private Sub CoreToolStrip_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles CoreToolStrip.ItemClicked
@@ -857,7 +853,8 @@ Public Class FormMain
         If dr.ShowDialog() = DialogResult.OK Then
             EditBox.Hide()
             Dim Str As String = dr.FileName
-            TextToNode(File.ReadAllText(Str))
+            EditBox.Text = File.ReadAllText(Str)
+            If Not TextToNode(EditBox.Text) Then EditBox.Show()
         End If
     End Sub
 
