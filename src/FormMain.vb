@@ -11,6 +11,8 @@ Public Class FormMain
     Private Const WM_LBUTTONDBLCLK As Integer = &H203
     Private Const EM_LINEFROMCHAR As Integer = &HC9
     Private DoubleClickUp As Boolean
+    ' Mono's TreeNode loses its children on the clipboard, so the copied node is kept here too.
+    Private ClipboardNode As TreeNode
     Declare Function ReleaseCapture Lib "user32.dll" () As Integer
 
     Private Sub WindowMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -65,9 +67,9 @@ Public Class FormMain
 
                     EditBox_Space = ""
                     If EditBox.TextLength <> 0 Then
-                        ' The line holding the caret. Its leading spaces are copied so the
-                        ' inserted line keeps the same indent.
-                        EditBox_Line = EditBox.GetLineFromCharIndex(EditBox.SelectionStart)
+                        ' The line holding the caret, counted by the line breaks before it. Its
+                        ' leading spaces are copied so the inserted line keeps the same indent.
+                        EditBox_Line = EditBox.Text.Substring(0, EditBox.SelectionStart).Split(vbLf).Length - 1
                         EditBox_LineCommand = EditBox.Lines(EditBox_Line)
                         For j = 1 To EditBox_LineCommand.Length
                             Space_char = Mid(EditBox_LineCommand, j, 1)
@@ -399,12 +401,14 @@ Public Class FormMain
         If CheckNodeIsSelect() Then
             Node = EditTree.SelectedNode
             Clipboard.SetData("MPE_Nodes", Node)
+            ClipboardNode = Node.Clone()
         End If
     End Sub
 
     Sub NodePaste()
         Dim CNode As TreeNode = Clipboard.GetData("MPE_Nodes")
         Dim FNode As TreeNode
+        If Not CNode Is Nothing And Not ClipboardNode Is Nothing Then CNode = ClipboardNode.Clone()
         If Not CNode Is Nothing Then
             FNode = EditTree.SelectedNode
             ' A selected child node gets the paste as a sibling. A selected root gets it as a
@@ -422,6 +426,7 @@ Public Class FormMain
         If CheckNodeIsSelect() Then
             Node = EditTree.SelectedNode
             Clipboard.SetData("MPE_Nodes", Node)
+            ClipboardNode = Node.Clone()
             Node.Remove()
         End If
     End Sub
@@ -573,8 +578,9 @@ Public Class FormMain
         KeyVal = e.KeyValue
         If KeyVal = Keys.Enter Then
             ' Runs on KeyUp, after the line break is in place, so the caret is already on the new
-            ' line. Minus one gives the line just ended, whose leading spaces are repeated.
-            Line = sender.GetLineFromCharIndex(sender.SelectionStart) - 1
+            ' line, the count of line breaks before the caret. One less gives the line just ended,
+            ' whose leading spaces are repeated.
+            Line = sender.Text.Substring(0, sender.SelectionStart).Split(vbLf).Length - 2
             Str1 = sender.Lines(Line)
             Space = ""
             For i = 1 To Str1.Length
