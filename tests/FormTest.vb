@@ -10,7 +10,7 @@ Public MustInherit Class FormTest
 
     ''' <summary>
     ''' One folder, emptied for each test and kept: Mono's file dialog opens in the folder it last
-    ''' used, and reports an error when that folder is gone.
+    ''' used (set to this one), and reports an error when that folder is gone.
     ''' </summary>
     Protected ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "MinecraftPermissionEditor.Tests")
     Protected Form As FormMain
@@ -22,6 +22,7 @@ Public MustInherit Class FormTest
         If Directory.Exists(Dir) Then Directory.Delete(Dir, True)
         Directory.CreateDirectory(Dir)
         Directory.SetCurrentDirectory(Dir)
+        GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig")?.GetMethod("SetValue").Invoke(Nothing, {"FileDialog", "LastFolder", Dir})
     End Sub
 
     Protected Function Start() As FormMain
