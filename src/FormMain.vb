@@ -163,10 +163,11 @@ Public Class FormMain
                         End If
                     End If
                 Catch E
-                    ' Any parse failure moves the file aside as com_old.yml, writes the bundled
-                    ' list and loads that instead. False still reports the failure even though the
-                    ' tree is filled.
+                    ' Any parse failure moves the file aside as com_old.yml, over an older one,
+                    ' writes the bundled list and loads that instead. False still reports the
+                    ' failure even though the tree is filled.
                     MsgBox("在第" & i & "行附近(波及±15行)转换发生了问题" & vbCrLf & "老版本权限文件重命名")
+                    If File.Exists("com_old.yml") Then Kill("com_old.yml")
                     Rename("com.yml", "com_old.yml")
                     File.WriteAllText("com.yml", My.Resources.com)
                     ReadCommandFile()
@@ -412,8 +413,10 @@ Public Class FormMain
         If Not CNode Is Nothing Then
             FNode = EditTree.SelectedNode
             ' A selected child node gets the paste as a sibling. A selected root gets it as a
-            ' child.
-            If Not EditTree.SelectedNode.Parent Is Nothing Then
+            ' child, and with nothing selected it becomes a root.
+            If FNode Is Nothing Then
+                EditTree.Nodes.Add(CNode)
+            ElseIf Not FNode.Parent Is Nothing Then
                 FNode.Parent.Nodes().Add(CNode)
             Else
                 FNode.Nodes().Add(CNode)
@@ -865,6 +868,8 @@ Public Class FormMain
     End Sub
 
     Sub RsaveFile()
+        ' Edits in the text view are parsed into the tree first; a parse error saves nothing.
+        If EditBox.Visible AndAlso Not TextToNode(EditBox.Text) Then Exit Sub
         If EditTree.GetNodeCount(True) <> 0 Then
             Dim dr As New System.Windows.Forms.SaveFileDialog()
             Dim Str As String
@@ -872,8 +877,7 @@ Public Class FormMain
             dr.Filter = "用户组配置文件|*.yml|所有文件|*.*"
             dr.FileName = "groups"
             If dr.ShowDialog() = DialogResult.OK Then
-                ' The text is rebuilt from the tree before writing, so text-mode edits not yet
-                ' converted back are replaced. An empty tree saves nothing.
+                ' The text is rebuilt from the tree before writing. An empty tree saves nothing.
                 NodeToText()
                 Str = dr.FileName
                 File.WriteAllText(Str, EditBox.Text)

@@ -24,9 +24,10 @@ Public Class CommandListTests
     End Sub
 
     <Fact>
-    Sub AComYmlThatFailsToParse_IsRenamed_AndTheBundledListLoaded()
+    Sub AComYmlThatFailsToParse_IsRenamed_OverAnOlderOne_AndTheBundledListLoaded()
         Dim bad = "one" & vbLf & "  two" & vbLf & "   three" & vbLf & " four"
         File.WriteAllText("com.yml", bad)
+        File.WriteAllText("com_old.yml", "an older list")
         Answer("OK")
         Dim f = Start()
         Assert.Equal(bad, File.ReadAllText("com_old.yml"))

@@ -70,6 +70,7 @@ users:
         Assert.Equal(" d:", f.EditBox.SelectedText)
 
         f.EditBox.Hide()
+        f.EditBox.Clear()
         File.WriteAllText("odd.yml", odd)
         Answer("Open|" + Path.Combine(Dir, "odd.yml"), "OK")
         Click(f.OpenButton)
@@ -79,12 +80,20 @@ users:
     End Sub
 
     <Fact>
-    Sub Save_WritesTheTreeAsYaml()
+    Sub Save_WritesTheWholeTreeAsYaml_WhenScrolled_AndWithTheTextViewsEdits()
         Dim f = Start()
         f.TextToNode(Groups)
+        f.EditTree.ExpandAll()
+        f.EditTree.TopNode = f.EditTree.Nodes(1)
         Answer("Save|" + Path.Combine(Dir, "saved.yml"))
         Click(f.SaveButton)
         Assert.Equal(Lines(Groups), Lines(File.ReadAllText("saved.yml")))
+
+        Click(f.NodeTurnTextButton)
+        f.EditBox.Text = "groups:" & vbLf & "  admin:"
+        Answer("Save|" + Path.Combine(Dir, "edited.yml"))
+        Key(f.EditBox, Keys.S Or Keys.Control)
+        Assert.Equal({"groups:", "  admin:"}, Lines(File.ReadAllText("edited.yml")))
     End Sub
 
     <Fact>

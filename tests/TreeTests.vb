@@ -68,7 +68,7 @@ Public Class TreeTests
     End Sub
 
     <Fact>
-    Sub CopyThenPaste_AndCutThenPaste()
+    Sub CopyThenPaste_AndCutThenPaste_AlsoWithNothingSelected()
         Dim f = Start()
         Dim groups = f.EditTree.Nodes.Add("groups:"), admin = groups.Nodes.Add("admin:")
         admin.Nodes.Add("default: false")
@@ -84,6 +84,11 @@ Public Class TreeTests
         f.EditTree.SelectedNode = groups
         Click(f.NodePasteButton)
         Assert.Equal({"admin:", "admin:"}, Texts(groups.Nodes))
+
+        Click(f.NodeCutButton)
+        Click(f.NodePasteButton)
+        Assert.Equal({"groups:"}, Texts(f.EditTree.Nodes))
+        Assert.Equal({"admin:", "admin:"}, Texts(f.EditTree.Nodes(0).Nodes))
     End Sub
 
     <Fact>
