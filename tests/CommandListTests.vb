@@ -1,5 +1,3 @@
-Imports System.Linq
-
 ''' <summary>The command list (CommandTree) and the program's start, exit and About.</summary>
 Public Class CommandListTests
     Inherits FormTest

@@ -1,5 +1,3 @@
-Imports System.Linq
-
 ''' <summary>The groups file as text: open, save, the tree / text view and the text view's keys.</summary>
 Public Class TextTests
     Inherits FormTest
