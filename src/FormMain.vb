@@ -19,10 +19,10 @@ Public Class FormMain
         '实现无窗体下拖动窗体功能
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ReleaseCapture()
-            ' &HF012 is SC_MOVE (61456, which is &HF010) plus HTCAPTION (2). The system starts a
-            ' caption drag, so the window moves even though the click was not on a title bar.
-            ' ReleaseCapture above releases the mouse first so the drag loop can take it.
-            SendMessage(Me.Handle, WM_SYSCOMMAND, &HF012, 0)
+            ' SC_MOVE plus HTCAPTION starts a caption drag, so the window moves even though the
+            ' click was not on a title bar. ReleaseCapture above releases the mouse first so the
+            ' drag loop can take it.
+            SendMessage(Me.Handle, WM_SYSCOMMAND, SC_MOVE + HTCAPTION, 0)
         End If
     End Sub
 
