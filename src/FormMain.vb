@@ -9,7 +9,6 @@ Public Class FormMain
     Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As String) As Integer
     Private Const WM_SYSCOMMAND As Integer = 274, SC_MOVE As Long = 61456&, WM_NCLBUTTONDOWN As Integer = 161, HTCAPTION As Short = 2
     Private Const WM_LBUTTONDBLCLK As Integer = &H203
-    Private Const EM_LINEFROMCHAR As Integer = &HC9
     Private DoubleClickUp As Boolean
     ' Mono's TreeNode loses its children on the clipboard, so the copied node is kept here too.
     Private ClipboardNode As TreeNode
