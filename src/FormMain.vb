@@ -41,7 +41,7 @@ Public Class FormMain
     Private Sub CommandTree_NodeMouseClick(sender As TreeView, e As TreeNodeMouseClickEventArgs) Handles CommandTree.NodeMouseClick
         Dim NodeToAdd As TreeNode
         Dim NodeToAdd_Top, NodeToAdd_Name, Node As String
-        Dim EditBox_Line As Integer, EditBox_LineCommand, Space, EditBox_Space, Space_char As String
+        Dim EditBox_Line As Integer, EditBox_LineCommand, EditBox_Space, Space_char As String
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
             If e.Node.IsExpanded Then
@@ -103,13 +103,12 @@ Public Class FormMain
             Dim TextLine() As String
             Text = Text.Trim
             TextLine = Text.Split(vbLf)           '文件行数组
-            Dim LineNodeType As Boolean, LineNodeCount As Integer = 0 '前节点是否为首个节点节点
+            Dim LineNodeType As Boolean '前节点是否为首个节点节点
             Dim TopSpaceLength As Integer
             Dim Node As New TreeNode, FrontNodeLevel As Integer = 0                          '父节点级别
             Dim TextCount As String        '每行文本
             Dim SpaceOffset As Integer
             Dim NodeLevel As Double        '节点层级
-            Dim BcVal As Integer
             Dim E As Exception             'Try-Catch捕获异常信息
 
             CommandTree.Nodes.Clear()
@@ -281,7 +280,7 @@ Public Class FormMain
 
     Public Function TextToNode(Str)
         Dim TextLine() As String
-        Dim NodeType As Boolean, NodeCount As Integer = 0
+        Dim NodeType As Boolean
         Dim TopSpaceLength As Integer
         Dim Node As New TreeNode, FrontNodeLevel As Integer = 0
         Dim TextCount As String, NodeLevel As Integer
@@ -291,7 +290,6 @@ Public Class FormMain
         Str = Str.Trim
         TextLine = Str.Split(CChar(vbLf))           '文件行数组
         NodeType = True
-        TextCount = Str
         For i As Integer = 0 To TextLine.Length - 1
             TextCount = TextLine(i).Trim
             Try
@@ -436,12 +434,7 @@ Public Class FormMain
     Sub NodeModInsert()
 
         If NodeModSelectButton.Text = "Default" Then                 '板模选择 默认/自定义
-            Dim Node, NodeChild, NodeInfo, NodePrefix, NodeTemp As TreeNode '必要变量声明
-            Node = New TreeNode
-            NodeChild = New TreeNode
-            NodeInfo = New TreeNode
-            NodePrefix = New TreeNode
-            NodeTemp = Nothing
+            Dim Node, NodeChild, NodeInfo As TreeNode '必要变量声明
 
             If CheckNodeIsSelect() Then                              '存在选中节点
                 ' A selected root gets a new "groups:" root. A deeper selection puts the group
@@ -455,15 +448,13 @@ Public Class FormMain
                 Node = EditTree.Nodes.Add("groups:")        '新建Groups
             End If
 
-            ' Order matters: NodeInfo is reassigned each time, so "info:" must be added last to
-            ' receive prefix and suffix.
             NodeChild = Node.Nodes.Add("groupname:")        '添加一个组
-            NodeInfo = NodeChild.Nodes.Add("default:")      '创建节点
-            NodeInfo = NodeChild.Nodes.Add("permissions:")  '创建节点
-            NodeInfo = NodeChild.Nodes.Add("inheritance: []") '创建节点
+            NodeChild.Nodes.Add("default:")                 '创建节点
+            NodeChild.Nodes.Add("permissions:")             '创建节点
+            NodeChild.Nodes.Add("inheritance: []")          '创建节点
             NodeInfo = NodeChild.Nodes.Add("info:")         '创建节点
-            NodePrefix = NodeInfo.Nodes.Add("prefix:")
-            NodePrefix = NodeInfo.Nodes.Add("suffix: ''")
+            NodeInfo.Nodes.Add("prefix:")
+            NodeInfo.Nodes.Add("suffix: ''")
             EditTree.ExpandAll()
 
         End If
@@ -526,7 +517,7 @@ Public Class FormMain
     End Sub
 
     Sub NodeLevelDown()
-        Dim Node, NodeChild, NodeFatherNext, NodeFatherPrev, NodeDStart As TreeNode
+        Dim Node, NodeFatherNext, NodeFatherPrev, NodeDStart As TreeNode
         If CheckNodeIsSelect() Then
             Node = EditTree.SelectedNode
             NodeFatherPrev = Nothing
@@ -576,9 +567,8 @@ Public Class FormMain
     Private Sub EditBox_KeyUp(
     ByVal sender As TextBox,
         ByVal e As System.Windows.Forms.KeyEventArgs) Handles EditBox.KeyUp
-        Dim KeyVal, Line As Integer, Str1, Space, Space_Char As String
-        KeyVal = e.KeyValue
-        If KeyVal = Keys.Enter Then
+        Dim Line As Integer, Str1, Space, Space_Char As String
+        If e.KeyValue = Keys.Enter Then
             ' Runs on KeyUp, after the line break is in place, so the caret is already on the new
             ' line, the count of line breaks before the caret. One less gives the line just ended,
             ' whose leading spaces are repeated.
@@ -639,18 +629,14 @@ Public Class FormMain
     ''' </summary>
     Sub NodeToText()
         Dim Node As TreeNode
-        Dim NodeText As String
 
         EditBox.Clear()
         If EditTree.GetNodeCount(True) = 0 Then Exit Sub
-        EditBox.Clear()
         Node = EditTree.Nodes(0)
-        NodeText = Nothing
         NodeToTextAdd(Node)
         While True
             If Node.Nodes.Count <> 0 Then
                 Node = Node.Nodes(0)
-                NodeText += Node.Text + vbCrLf
                 NodeToTextAdd(Node)
             Else
                 Do
@@ -860,8 +846,7 @@ Public Class FormMain
         dr.FileName = "groups"
         If dr.ShowDialog() = DialogResult.OK Then
             EditBox.Hide()
-            Dim Str As String = dr.FileName
-            EditBox.Text = File.ReadAllText(Str)
+            EditBox.Text = File.ReadAllText(dr.FileName)
             If Not TextToNode(EditBox.Text) Then EditBox.Show()
         End If
     End Sub
@@ -871,15 +856,13 @@ Public Class FormMain
         If EditBox.Visible AndAlso Not TextToNode(EditBox.Text) Then Exit Sub
         If EditTree.GetNodeCount(True) <> 0 Then
             Dim dr As New System.Windows.Forms.SaveFileDialog()
-            Dim Str As String
             dr.DefaultExt = "yml"
             dr.Filter = "用户组配置文件|*.yml|所有文件|*.*"
             dr.FileName = "groups"
             If dr.ShowDialog() = DialogResult.OK Then
                 ' The text is rebuilt from the tree before writing. An empty tree saves nothing.
                 NodeToText()
-                Str = dr.FileName
-                File.WriteAllText(Str, EditBox.Text)
+                File.WriteAllText(dr.FileName, EditBox.Text)
             End If
         End If
     End Sub
