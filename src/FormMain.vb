@@ -554,7 +554,7 @@ Public Class FormMain
         If CheckNodeIsSelect() Then
             Node = EditTree.SelectedNode
             EditTextBox.Show()
-            EditTextBox.Size = New Point(Node.Bounds.Size.Width + 100, Node.Bounds.Size.Height)
+            EditTextBox.Size = New Size(Node.Bounds.Size.Width + 100, Node.Bounds.Size.Height)
             ' The editor is laid over the node, 100 px wider than its text, with the caret at the
             ' end.
             EditTextBox.Location = New Point(Node.Bounds.Location.X + 1, Node.Bounds.Location.Y)
@@ -812,7 +812,7 @@ Public Class FormMain
 
     Sub FontToolStripShow()
         If EditBox.Visible Then
-            Dim pos As Point = New Point(EditBox.GetPositionFromCharIndex(EditBox.SelectionStart))
+            Dim pos As Point = EditBox.GetPositionFromCharIndex(EditBox.SelectionStart)
             pos.Y += 20 '修正高度
             ' X is forced to -10 and then clamped, so in text mode the palette always sits at x =
             ' 2. Y is 20 px below the caret.
