@@ -103,35 +103,35 @@ Public Class FormMain
             Dim TextLine() As String
             Text = Text.Trim
             TextLine = Text.Split(vbLf)           '文件行数组
-            Dim LineNodeType As Boolean '前节点是否为首个节点节点
+            Dim FirstLine As Boolean '前节点是否为首个节点节点
             Dim TopSpaceLength As Integer
             Dim Node As New TreeNode, FrontNodeLevel As Integer = 0                          '父节点级别
-            Dim TextCount As String        '每行文本
+            Dim LineText As String        '每行文本
             Dim SpaceOffset As Integer
             Dim NodeLevel As Double        '节点层级
             Dim E As Exception             'Try-Catch捕获异常信息
 
             CommandTree.Nodes.Clear()
-            LineNodeType = True
+            FirstLine = True
             For i As Integer = 0 To TextLine.Length - 1
-                TextCount = TextLine(i).Trim
+                LineText = TextLine(i).Trim
                 Try
                     '排除空行
-                    If TextCount.Length > 1 And Not TextCount.StartsWith("#") Then
+                    If LineText.Length > 1 And Not LineText.StartsWith("#") Then
 
                         ' The first line that counts sets the baseline indent. All later indents
                         ' are measured from it, and an offset of 0 makes a new root.
-                        If LineNodeType Then
+                        If FirstLine Then
 
                             TopSpaceLength = SpaceBlockLength(TextLine(i))
-                            Node = CommandTree.Nodes.Add(TextCount)
-                            LineNodeType = False
+                            Node = CommandTree.Nodes.Add(LineText)
+                            FirstLine = False
 
                         Else
 
                             SpaceOffset = SpaceBlockLength(TextLine(i)) - TopSpaceLength
                             If SpaceOffset = 0 Then
-                                Node = CommandTree.Nodes.Add(TextCount)
+                                Node = CommandTree.Nodes.Add(LineText)
                             Else
                                 ' The indent unit is two spaces, and the result is the level
                                 ' change since the previous line. Example: previous line at 4
@@ -140,11 +140,11 @@ Public Class FormMain
                                 ' give halves and fall to the Else branch.
                                 NodeLevel = SpaceOffset / 2 - FrontNodeLevel
                                 If NodeLevel = -1 Then           '刚好缩进1格
-                                    Node = Node.Parent.Parent.Nodes.Add(TextCount)
+                                    Node = Node.Parent.Parent.Nodes.Add(LineText)
                                 ElseIf NodeLevel = 0 Then        '刚好缩进0格
-                                    Node = Node.Parent.Nodes.Add(TextCount)
+                                    Node = Node.Parent.Nodes.Add(LineText)
                                 ElseIf NodeLevel = 1 Then        '刚好缩进1+格
-                                    Node = Node.Nodes.Add(TextCount)
+                                    Node = Node.Nodes.Add(LineText)
                                 Else                             '0 ~ -1 被舍弃   不是 0 -1的奇数
                                     ' Climbs from the previous node to the parent of the new one,
                                     ' then adds the new node as a child. Example: previous node at
@@ -153,7 +153,7 @@ Public Class FormMain
                                     For j As Integer = SpaceOffset / 2 To FrontNodeLevel
                                         Node = Node.Parent
                                     Next
-                                    Node = Node.Nodes.Add(TextCount)
+                                    Node = Node.Nodes.Add(LineText)
                                 End If
                             End If
                             FrontNodeLevel = SpaceOffset / 2
@@ -280,63 +280,63 @@ Public Class FormMain
 
     Public Function TextToNode(Str)
         Dim TextLine() As String
-        Dim NodeType As Boolean
+        Dim FirstLine As Boolean
         Dim TopSpaceLength As Integer
         Dim Node As New TreeNode, FrontNodeLevel As Integer = 0
-        Dim TextCount As String, NodeLevel As Integer
-        Dim BcVal As Integer
+        Dim LineText As String, SpaceOffset As Integer
+        Dim ItemOffset As Integer
 
         EditTree.Nodes.Clear()
         Str = Str.Trim
         TextLine = Str.Split(CChar(vbLf))           '文件行数组
-        NodeType = True
+        FirstLine = True
         For i As Integer = 0 To TextLine.Length - 1
-            TextCount = TextLine(i).Trim
+            LineText = TextLine(i).Trim
             Try
-                If TextCount.Length > 1 And Not TextCount.StartsWith("#") Then
-                    If NodeType Then
+                If LineText.Length > 1 And Not LineText.StartsWith("#") Then
+                    If FirstLine Then
                         TopSpaceLength = SpaceBlockLength(TextLine(i))
-                        Node = EditTree.Nodes.Add(TextCount)
-                        NodeType = False
+                        Node = EditTree.Nodes.Add(LineText)
+                        FirstLine = False
                     Else
-                        NodeLevel = SpaceBlockLength(TextLine(i)) - TopSpaceLength    '- = 上移
+                        SpaceOffset = SpaceBlockLength(TextLine(i)) - TopSpaceLength    '- = 上移
 
-                        If NodeLevel = 0 Then                        '没升没降
+                        If SpaceOffset = 0 Then                        '没升没降
 
-                            Node = EditTree.Nodes.Add(TextCount)
+                            Node = EditTree.Nodes.Add(LineText)
                         Else
                             '自动添加相同级Node放置位置
-                            Select Case NodeLevel / 2 - FrontNodeLevel
+                            Select Case SpaceOffset / 2 - FrontNodeLevel
                                 Case -1                              '刚好缩进1格
-                                    Node = Node.Parent.Parent.Nodes.Add(TextCount)
+                                    Node = Node.Parent.Parent.Nodes.Add(LineText)
                                 Case 0                               '刚好缩进0格
-                                    Node = Node.Parent.Nodes.Add(TextCount)
+                                    Node = Node.Parent.Nodes.Add(LineText)
                                 Case 1                               '刚好缩进1+格
-                                    Node = Node.Nodes.Add(TextCount)
+                                    Node = Node.Nodes.Add(LineText)
                                 Case Else                            '0 ~ -1 被舍弃   不是 0 -1的奇数
-                                    For j As Integer = NodeLevel / 2 To FrontNodeLevel
+                                    For j As Integer = SpaceOffset / 2 To FrontNodeLevel
                                         Node = Node.Parent
                                     Next
-                                    Node = Node.Nodes.Add(TextCount)
+                                    Node = Node.Nodes.Add(LineText)
                             End Select
                             ' These keys are placed by their indent like any other line. Every
                             ' following line starting with "-" becomes their child, whatever its
                             ' indent, up to the end of the text.
-                            If TextCount.StartsWith("permissions:") Or TextCount.StartsWith("inheritance:") Then
-                                BcVal = 1
-                                TextCount = If(i + BcVal < TextLine.Length, TextLine(i + BcVal).Trim, "")
-                                While TextCount.StartsWith("-")
-                                    Node.Nodes.Add(TextCount)
-                                    BcVal += 1
-                                    TextCount = If(i + BcVal < TextLine.Length, TextLine(i + BcVal).Trim, "")
+                            If LineText.StartsWith("permissions:") Or LineText.StartsWith("inheritance:") Then
+                                ItemOffset = 1
+                                LineText = If(i + ItemOffset < TextLine.Length, TextLine(i + ItemOffset).Trim, "")
+                                While LineText.StartsWith("-")
+                                    Node.Nodes.Add(LineText)
+                                    ItemOffset += 1
+                                    LineText = If(i + ItemOffset < TextLine.Length, TextLine(i + ItemOffset).Trim, "")
                                 End While
                                 ' Skips the consumed list lines, so Next lands on the first line
                                 ' after them. Example: a key at 10 with items at 11 and 12 ends
-                                ' with BcVal 3, i becomes 12, and the loop resumes at 13.
-                                i = i + BcVal - 1
+                                ' with ItemOffset 3, i becomes 12, and the loop resumes at 13.
+                                i = i + ItemOffset - 1
                             End If
                         End If
-                        FrontNodeLevel = NodeLevel / 2
+                        FrontNodeLevel = SpaceOffset / 2
                     End If
                 End If
             Catch Ex As Exception
@@ -517,12 +517,12 @@ Public Class FormMain
     End Sub
 
     Sub NodeLevelDown()
-        Dim Node, NodeFatherNext, NodeFatherPrev, NodeDStart As TreeNode
+        Dim Node, NodeFatherNext, NodeFatherPrev, NodeNewFather As TreeNode
         If CheckNodeIsSelect() Then
             Node = EditTree.SelectedNode
             NodeFatherPrev = Nothing
             NodeFatherNext = Nothing
-            NodeDStart = Nothing
+            NodeNewFather = Nothing
             If Node.Level <> 0 Then
                 ' Only nodes at level 2 or deeper move. Both siblings are read now because after
                 ' Remove the node has none.
@@ -530,16 +530,16 @@ Public Class FormMain
                 If Not Node.Parent.Parent Is Nothing Then NodeFatherNext = Node.NextNode
 
                 If Not NodeFatherPrev Is Nothing Then
-                    NodeDStart = NodeFatherPrev
+                    NodeNewFather = NodeFatherPrev
                 Else
-                    If Not NodeFatherNext Is Nothing Then NodeDStart = NodeFatherNext
+                    If Not NodeFatherNext Is Nothing Then NodeNewFather = NodeFatherNext
                 End If
 
-                If Not NodeDStart Is Nothing Then
+                If Not NodeNewFather Is Nothing Then
                     Node.Remove()
                     ' The node becomes the second child of its previous sibling, or of its next
                     ' sibling when it was first; the only child where that sibling has none.
-                    NodeDStart.Nodes.Insert(Math.Min(1, NodeDStart.Nodes.Count), Node)
+                    NodeNewFather.Nodes.Insert(Math.Min(1, NodeNewFather.Nodes.Count), Node)
                     EditTree.SelectedNode = Node
                 End If
             End If
@@ -567,16 +567,16 @@ Public Class FormMain
     Private Sub EditBox_KeyUp(
     ByVal sender As TextBox,
         ByVal e As System.Windows.Forms.KeyEventArgs) Handles EditBox.KeyUp
-        Dim Line As Integer, Str1, Space, Space_Char As String
+        Dim Line As Integer, LineText, Space, Space_Char As String
         If e.KeyValue = Keys.Enter Then
             ' Runs on KeyUp, after the line break is in place, so the caret is already on the new
             ' line, the count of line breaks before the caret. One less gives the line just ended,
             ' whose leading spaces are repeated.
             Line = sender.Text.Substring(0, sender.SelectionStart).Split(vbLf).Length - 2
-            Str1 = sender.Lines(Line)
+            LineText = sender.Lines(Line)
             Space = ""
-            For i = 1 To Str1.Length
-                Space_Char = Mid(Str1, i, 1)
+            For i = 1 To LineText.Length
+                Space_Char = Mid(LineText, i, 1)
                 If Space_Char = " " Then Space += " " Else Exit For
             Next
             EditBox.SelectedText = Space
@@ -662,19 +662,19 @@ Public Class FormMain
         End While
     End Sub
 
-    Sub NodeToTextAdd(_Snode As TreeNode)
+    Sub NodeToTextAdd(Node As TreeNode)
         Dim SpaceStr As String = String.Empty
-        Dim Str As String = _Snode.Text.Trim
+        Dim Str As String = Node.Text.Trim
 
-        If Not _Snode.Parent Is Nothing Then
+        If Not Node.Parent Is Nothing Then
 
             ' Children of a "permissions" key and any "-" entry always get four spaces, whatever
             ' their depth. Other nodes get two spaces per level. Example: "prefix:" at level 3
             ' gets six spaces.
-            If _Snode.Parent.Text.Trim.StartsWith("permissions") Or _Snode.Text.StartsWith("-") Then
+            If Node.Parent.Text.Trim.StartsWith("permissions") Or Node.Text.StartsWith("-") Then
                 SpaceStr = "    "
             Else
-                For j = 0 To _Snode.Level - 1
+                For j = 0 To Node.Level - 1
                     SpaceStr += "  "
                 Next
             End If
@@ -840,13 +840,13 @@ Public Class FormMain
     End Sub
 
     Sub OpenFile()
-        Dim dr As New System.Windows.Forms.OpenFileDialog()
-        dr.DefaultExt = "yml"
-        dr.Filter = "用户组配置文件|*.yml|所有文件|*.*"
-        dr.FileName = "groups"
-        If dr.ShowDialog() = DialogResult.OK Then
+        Dim Dialog As New System.Windows.Forms.OpenFileDialog()
+        Dialog.DefaultExt = "yml"
+        Dialog.Filter = "用户组配置文件|*.yml|所有文件|*.*"
+        Dialog.FileName = "groups"
+        If Dialog.ShowDialog() = DialogResult.OK Then
             EditBox.Hide()
-            EditBox.Text = File.ReadAllText(dr.FileName)
+            EditBox.Text = File.ReadAllText(Dialog.FileName)
             If Not TextToNode(EditBox.Text) Then EditBox.Show()
         End If
     End Sub
@@ -855,14 +855,14 @@ Public Class FormMain
         ' Edits in the text view are parsed into the tree first; a parse error saves nothing.
         If EditBox.Visible AndAlso Not TextToNode(EditBox.Text) Then Exit Sub
         If EditTree.GetNodeCount(True) <> 0 Then
-            Dim dr As New System.Windows.Forms.SaveFileDialog()
-            dr.DefaultExt = "yml"
-            dr.Filter = "用户组配置文件|*.yml|所有文件|*.*"
-            dr.FileName = "groups"
-            If dr.ShowDialog() = DialogResult.OK Then
+            Dim Dialog As New System.Windows.Forms.SaveFileDialog()
+            Dialog.DefaultExt = "yml"
+            Dialog.Filter = "用户组配置文件|*.yml|所有文件|*.*"
+            Dialog.FileName = "groups"
+            If Dialog.ShowDialog() = DialogResult.OK Then
                 ' The text is rebuilt from the tree before writing. An empty tree saves nothing.
                 NodeToText()
-                File.WriteAllText(dr.FileName, EditBox.Text)
+                File.WriteAllText(Dialog.FileName, EditBox.Text)
             End If
         End If
     End Sub
