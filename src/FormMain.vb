@@ -106,7 +106,7 @@ Public Class FormMain
             Dim FirstLine As Boolean '前节点是否为首个节点节点
             Dim TopSpaceLength As Integer
             Dim Node As New TreeNode, FrontNodeLevel As Integer = 0                          '父节点级别
-            Dim LineText As String        '每行文本
+            Dim LineText As String         '每行文本
             Dim SpaceOffset As Integer
             Dim NodeLevel As Double        '节点层级
             Dim E As Exception             'Try-Catch捕获异常信息
@@ -301,7 +301,7 @@ Public Class FormMain
                     Else
                         SpaceOffset = SpaceBlockLength(TextLine(i)) - TopSpaceLength    '- = 上移
 
-                        If SpaceOffset = 0 Then                        '没升没降
+                        If SpaceOffset = 0 Then                      '没升没降
 
                             Node = EditTree.Nodes.Add(LineText)
                         Else
