@@ -12,6 +12,9 @@ Public Class FormMain
     Private DoubleClickUp As Boolean
     ' Mono's TreeNode loses its children on the clipboard, so the copied node is kept here too.
     Private ClipboardNode As TreeNode
+    ' An Enter that closes a message box or a dialog sends its key-up to EditBox; only one whose
+    ' key-down came to EditBox broke a line there.
+    Private EnterDown As Boolean
     Declare Function ReleaseCapture Lib "user32.dll" () As Integer
 
     Private Sub WindowMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -568,7 +571,8 @@ Public Class FormMain
     ByVal sender As TextBox,
         ByVal e As System.Windows.Forms.KeyEventArgs) Handles EditBox.KeyUp
         Dim Line As Integer, LineText, Space, Space_Char As String
-        If e.KeyValue = Keys.Enter Then
+        If e.KeyValue = Keys.Enter And EnterDown Then
+            EnterDown = False
             ' Runs on KeyUp, after the line break is in place, so the caret is already on the new
             ' line, the count of line breaks before the caret. One less gives the line just ended,
             ' whose leading spaces are repeated.
@@ -586,6 +590,7 @@ Public Class FormMain
     Private Sub EditBox_KeyDown(
     ByVal sender As TextBox,
         ByVal e As System.Windows.Forms.KeyEventArgs) Handles EditBox.KeyDown
+        EnterDown = e.KeyCode = Keys.Enter
         Select Case e.KeyCode
             Case Keys.A
                 If e.Control And Not e.Alt And Not e.Shift Then

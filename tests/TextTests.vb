@@ -95,11 +95,20 @@ users:
     End Sub
 
     <Fact>
-    Sub TextViewKeys_EnterKeepsTheIndent_CtrlASelectsAll()
+    Sub TextViewKeys_EnterKeepsTheIndent_NotOnTheKeyUpOfAnotherWindowsEnter_CtrlASelectsAll()
         Dim f = Start()
         Click(f.NodeTurnTextButton)
-        f.EditBox.Text = "groups:" & vbCrLf & "  admin:" & vbCrLf
+        Dim text = "groups:" & vbCrLf & "  admin:" & vbCrLf
+        f.EditBox.Text = text
+        ' The key-up alone of an Enter that closed a message box: on the first line, then with a
+        ' line selected.
+        f.EditBox.Select(0, 0)
+        Raise(f.EditBox, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        f.EditBox.Select(9, 8)
+        Raise(f.EditBox, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Assert.Equal(text, f.EditBox.Text)
         f.EditBox.SelectionStart = f.EditBox.TextLength
+        Key(f.EditBox, Keys.Enter)
         Raise(f.EditBox, "OnKeyUp", New KeyEventArgs(Keys.Enter))
         Assert.Equal("  ", f.EditBox.Lines(2))
         Key(f.EditBox, Keys.A Or Keys.Control)
